@@ -24,6 +24,7 @@ Public Class PollTests
                      Assert.Equal(503.937F, ReadSlot(36), 3)
                      SendKey(f, Keys.A, False)
                      SendKey(f, Keys.M, False)
+                     f.PollSlots()
 
                      f.txt_Octave.NumericValue = 0
                      f.txt_FirstKeySlot.NumericValue = 980
