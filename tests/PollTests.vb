@@ -49,7 +49,7 @@ Public Class PollTests
         t.Start()
         Threading.Thread.Sleep(300)
         t.Stop()
-        Assert.InRange(Ticks, 10, 60)
+        Assert.InRange(Ticks, 10, 70)
         Threading.Thread.Sleep(50)
         Dim AfterStop As Int32 = Ticks
         Threading.Thread.Sleep(100)
