@@ -38,6 +38,7 @@ Friend Module Module_Utils
     ''' </summary>
     Friend Sub Load_INI()
         If Not IO.File.Exists(INI_FileName) Then Exit Sub
+        Dim Boxes() As MyTextBox = ParamBoxes()
         For Each Line As String In IO.File.ReadAllLines(INI_FileName)
             Dim Parts() As String = Line.Split("="c)
             Dim Value As Single
@@ -46,7 +47,7 @@ Friend Module Module_Utils
                 Case "Left" : Form1.Left = CInt(Value)
                 Case "Top" : Form1.Top = CInt(Value)
                 Case Else
-                    For Each box As MyTextBox In ParamBoxes()
+                    For Each box As MyTextBox In Boxes
                         If box.Name = Parts(0) Then box.NumericValue = Value
                     Next
             End Select
