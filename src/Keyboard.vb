@@ -10,10 +10,10 @@ Namespace Global.Pribevel
     ''' </summary>
     Friend Module Keyboard
 
-        Private Const WM_KEYDOWN As Int32 = &H100
-        Private Const WM_KEYUP As Int32 = &H101
-        Private Const WM_SYSKEYDOWN As Int32 = &H104
-        Private Const WM_SYSKEYUP As Int32 = &H105
+        Friend Const WM_KEYDOWN As Int32 = &H100
+        Friend Const WM_KEYUP As Int32 = &H101
+        Friend Const WM_SYSKEYDOWN As Int32 = &H104
+        Friend Const WM_SYSKEYUP As Int32 = &H105
 
         Private ReadOnly KeysDown(255) As Boolean
         Private Filter As KeyMessageFilter

@@ -38,7 +38,7 @@ Friend Module FormRunner
     ''' filters, then the control's key preprocessing and its window procedure.
     ''' </summary>
     Friend Sub SendKey(ByVal Target As Control, ByVal k As Keys, ByVal Down As Boolean)
-        Dim m As Message = Message.Create(Target.Handle, If(Down, &H100, &H101), New IntPtr(k), IntPtr.Zero)
+        Dim m As Message = Message.Create(Target.Handle, If(Down, Pribevel.Keyboard.WM_KEYDOWN, Pribevel.Keyboard.WM_KEYUP), New IntPtr(k), IntPtr.Zero)
         If Application.FilterMessage(m) OrElse Target.PreProcessMessage(m) Then Exit Sub
         Target.WindowTarget.OnMessage(m)
     End Sub
